@@ -33,8 +33,8 @@ Public Class FennelixTests
         Dim csv As String = Path.Combine(Dossier, "Param_fennelix.csv")
         Dim origine As String = File.ReadAllText(csv)
         NORM_NORME = Nothing
-        Using fenetre As New Form1
-            fenetre.Show()
+        Using principale As New Form1
+            principale.Show()
         End Using
         Assert.Equal("S10.G01.00.011", NORM_NORME)
         Assert.Equal("", Fenetre.Text1.Text)
