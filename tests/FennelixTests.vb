@@ -100,15 +100,15 @@ Public Class FennelixTests
     <Fact>
     Public Sub CorrectionFichierNettoieSupprimeEtRecompte()
         Dim fichier As String = Dads("V01X06", "S10.G01.00.003.007,'75056'", "S30.G01.00.001,'1800175056001'",
-                                    "S30.G01.00.002,'Mr Dupont'", "S30.G01.00.003,""Jean2""", "S30.G01.00.004,'D'ARC'",
+                                    "S30.G01.00.002,'Mr Dupont'", "S30.G01.00.003,""Jean2""", "S30.G01.00.004,'D'ARC'", "S30.G01.00.005,", "",
                                     "S20.G01.00.009.007,'75056'", "S30.G01.00.008.007,'75056'", "S80.G01.00.003.001,'BAT A'",
                                     "S80.G01.00.003.007,'75056'", "S80.G01.00.003.009,'PARIS'", "S80.G01.00.003.006,'1 RUE #2'",
                                     "S90.G01.00.001,'99'", "S90.G01.00.002,'1'")
         correction_fichier(fichier)
         Assert.Equal({"S10.G01.00.001.001,'123456789'", "S10.G01.00.001.002,'00012'", "S10.G01.00.002,'MAIRIE DE TEST'",
                       "S10.G01.00.011,'V01X06'", "S30.G01.00.001,'1800175056001'", "S30.G01.00.002,'XDUPONT'",
-                      "S30.G01.00.003,'JEANX'", "S30.G01.00.004,'D'ARC'", "S80.G01.00.003.006,'X RUE XX'",
-                      "S90.G01.00.001,'11'", "S90.G01.00.002,'1'"},
+                      "S30.G01.00.003,'JEANX'", "S30.G01.00.004,'D'ARC'", "S30.G01.00.005,''", "S80.G01.00.003.006,'X RUE XX'",
+                      "S90.G01.00.001,'12'", "S90.G01.00.002,'1'"},
                      File.ReadAllLines(Left(fichier, Len(fichier) - 4) & "_corrige.txt"))
         Assert.EndsWith("Un fichier corrigé est disponible.", Fenetre.Text1.Text)
     End Sub
