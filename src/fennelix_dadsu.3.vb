@@ -167,307 +167,311 @@ Partial Module fennelix_dadsu
             .Maximum = Nb_total_lignes_av_erreur + 2
             .Value = 1
             .Step = 1
-            While Not EOF(1)
-                Ligne = LineInput(1)
-                ' The field code is upper-cased, so matching against the NORM_ constants is always
-                ' on upper-case text.
-                Champ = UCase(Split2(Ligne, ",", 1))
-                Temp = Split2(Ligne, ",", 2)
-                ' This drops the first and last character of the value, which are its delimiters.
-                ' For "'12.50'" (length 7), Right keeps the last 6 characters and Left the first
-                ' 5, giving 12.50. Every value must carry both delimiters for this to give the
-                ' bare value.
-                Temp = Left(Right(Temp, Len(Temp) - 1), (Len(Temp) - 2))
-                ' CDbl parses with the current culture, which under fr-FR expects a comma as
-                ' decimal separator. This swap lets amounts written as 12.50 convert. It also
-                ' changes any dot in non-numeric values such as names.
-                If My.Application.Culture.ToString = "fr-FR" Then
-                    Temp = Temp.Replace(".", ",")
-                End If
-                Form1.ProgressBar1.Value = Form1.ProgressBar1.Value + 1
-                Select Case Champ
-                    Case NORM_SIREN_EMET
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Emetteur trouvé :  " + Temp
-                    Case NORM_NIC_EMET
-                        ' The NIC is appended without a line break, so it follows the SIREN shown
-                        ' just before it.
-                        Form1.Text1.Text = Form1.Text1.Text + Temp
-                    Case NORM_NOM_EMET
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Raison sociale : " + Temp
-                    Case NORM_REF_ENVOI
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Référence Envoi : " + Temp
-                    Case NORM_LOGICIEL
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Logiciel : " + Temp
-                    Case NORM_EDITEUR
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Editeur : " + Temp
-                    Case NORM_VERSION
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Version : " + Temp
-                    Case NORM_CLEF_DADSU_CTL
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Clé de controle de DADS-U CTL : " + Temp
-                    Case NORM_SERVICE
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Service : " + Temp
-                    Case NORM_TYPE_FICHIER
-                        ' Codes other than "01" and "02" display nothing.
-                        If Temp = "01" Then
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Fichier TEST - Code " + Temp
-                        End If
-                        If Temp = "02" Then
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Fichier REEL - Code " + Temp
-                        End If
-                    Case NORM_NORME
-                        ' Any other norm stops the analysis here. The file is closed, and no
-                        ' coherence report is written or opened.
-                        If Temp <> "V01X06" Then
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + vbCrLf + vbCrLf + "Seuls les fichiers à la norme V01X06 sont gérés, votre fichier est à la norme " & Temp
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "ARRET DE L'ANALYSE"
-                            FileClose(1)
-                            Exit Function
-                        End If
+            Try
+                While Not EOF(1)
+                    Ligne = LineInput(1)
+                    ' The field code is upper-cased, so matching against the NORM_ constants is always
+                    ' on upper-case text.
+                    Champ = UCase(Split2(Ligne, ",", 1))
+                    Temp = Split2(Ligne, ",", 2)
+                    ' This drops the first and last character of the value, which are its delimiters.
+                    ' For "'12.50'" (length 7), Right keeps the last 6 characters and Left the first
+                    ' 5, giving 12.50. Every value must carry both delimiters for this to give the
+                    ' bare value. A value shorter than two characters, or a missing one, gives an
+                    ' empty value.
+                    If Len(Temp) < 2 Then Temp = "" Else Temp = Left(Right(Temp, Len(Temp) - 1), (Len(Temp) - 2))
+                    ' CDbl parses with the current culture, which under fr-FR and other cultures
+                    ' expects a comma as decimal separator. This swap lets amounts written as 12.50
+                    ' convert. It also changes any dot in non-numeric values such as names.
+                    If My.Application.Culture.NumberFormat.NumberDecimalSeparator = "," Then
+                        Temp = Temp.Replace(".", ",")
+                    End If
+                    Form1.ProgressBar1.Value = Form1.ProgressBar1.Value + 1
+                    Select Case Champ
+                        Case NORM_SIREN_EMET
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Emetteur trouvé :  " + Temp
+                        Case NORM_NIC_EMET
+                            ' The NIC is appended without a line break, so it follows the SIREN shown
+                            ' just before it.
+                            Form1.Text1.Text = Form1.Text1.Text + Temp
+                        Case NORM_NOM_EMET
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Raison sociale : " + Temp
+                        Case NORM_REF_ENVOI
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Référence Envoi : " + Temp
+                        Case NORM_LOGICIEL
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Logiciel : " + Temp
+                        Case NORM_EDITEUR
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Editeur : " + Temp
+                        Case NORM_VERSION
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Version : " + Temp
+                        Case NORM_CLEF_DADSU_CTL
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Clé de controle de DADS-U CTL : " + Temp
+                        Case NORM_SERVICE
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Service : " + Temp
+                        Case NORM_TYPE_FICHIER
+                            ' Codes other than "01" and "02" display nothing.
+                            If Temp = "01" Then
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Fichier TEST - Code " + Temp
+                            End If
+                            If Temp = "02" Then
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Fichier REEL - Code " + Temp
+                            End If
+                        Case NORM_NORME
+                            ' Any other norm stops the analysis here. The file is closed, and no
+                            ' coherence report is written or opened.
+                            If Temp <> "V01X06" Then
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + vbCrLf + vbCrLf + "Seuls les fichiers à la norme V01X06 sont gérés, votre fichier est à la norme " & Temp
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "ARRET DE L'ANALYSE"
+                                FileClose(1)
+                                Exit Function
+                            End If
 
-                    Case NORM_SIREN_ENTREPRISE
-                        entreprise = Temp
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "...Entreprise trouvée :  " + Temp
-                    Case NORM_NIC_ETABLISSEMENT
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "......Etablissement trouvé : " + Temp
-                    Case NORM_NOM_ETABLISSEMENT
-                        ' The name is appended on the same line as the establishment NIC.
-                        Form1.Text1.Text = Form1.Text1.Text + "   " + Temp
-                    Case NORM_EFF_ETABLISSEMENT
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + ".........Effectifs au 31/12 : " + Temp
-                        ' With Option Strict Off, the text is compared as a number, so "000" also
-                        ' counts as zero. A non-numeric value fails the conversion.
-                        If Temp = 0 Then
-                            Form1.Text1.Text = Form1.Text1.Text + "      ATTENTION AUCUN SALARIES DECLARE POUR L'ETABLISSEMENT..."
-                        End If
-                    Case NORM_ETAB_SANS_SAL
-                        If Temp = "01" Then
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "......ATTENTION AUCUN SALARIES DECLARE POUR L'ETABLISSEMENT..."
-                        End If
+                        Case NORM_SIREN_ENTREPRISE
+                            entreprise = Temp
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "...Entreprise trouvée :  " + Temp
+                        Case NORM_NIC_ETABLISSEMENT
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "......Etablissement trouvé : " + Temp
+                        Case NORM_NOM_ETABLISSEMENT
+                            ' The name is appended on the same line as the establishment NIC.
+                            Form1.Text1.Text = Form1.Text1.Text + "   " + Temp
+                        Case NORM_EFF_ETABLISSEMENT
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + ".........Effectifs au 31/12 : " + Temp
+                            ' With Option Strict Off, the text is compared as a number, so "000" also
+                            ' counts as zero. A non-numeric value fails the conversion.
+                            If Temp = 0 Then
+                                Form1.Text1.Text = Form1.Text1.Text + "      ATTENTION AUCUN SALARIES DECLARE POUR L'ETABLISSEMENT..."
+                            End If
+                        Case NORM_ETAB_SANS_SAL
+                            If Temp = "01" Then
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "......ATTENTION AUCUN SALARIES DECLARE POUR L'ETABLISSEMENT..."
+                            End If
 
-                    ' Any value other than "01", including an empty one, is reported as not
-                    ' liable; the same holds for the two taxes below.
-                    Case NORM_ASSU_TAXE_SAL
-                        If Temp = "01" Then
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt Assujetti à la taxe sur les salaires."
-                        Else
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt NON Assujetti à la taxe sur les salaires."
-                        End If
+                        ' Any value other than "01", including an empty one, is reported as not
+                        ' liable; the same holds for the two taxes below.
+                        Case NORM_ASSU_TAXE_SAL
+                            If Temp = "01" Then
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt Assujetti à la taxe sur les salaires."
+                            Else
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt NON Assujetti à la taxe sur les salaires."
+                            End If
 
-                    Case NORM_ASSU_TAXE_APPR
-                        If Temp = "01" Then
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt Assujetti à la taxe d'apprentissage"
-                        Else
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt NON Assujetti à la taxe d'apprentissage"
-                        End If
+                        Case NORM_ASSU_TAXE_APPR
+                            If Temp = "01" Then
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt Assujetti à la taxe d'apprentissage"
+                            Else
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt NON Assujetti à la taxe d'apprentissage"
+                            End If
 
-                    Case NORM_BAS_TAXE_APPR
-                        ' T_Bas_Taxe_Appr holds text, so the converted amount is stored back as a
-                        ' string. Before the first period it lands in slot 0.
-                        T_Bas_Taxe_Appr(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_BAS_TAXE_APPR
+                            ' T_Bas_Taxe_Appr holds text, so the converted amount is stored back as a
+                            ' string. Before the first period it lands in slot 0.
+                            T_Bas_Taxe_Appr(compt_Nb_Acti_Sal) = CDbl(Temp)
 
-                    Case NORM_ASSU_CONT_SUP_APPR
-                        If Temp = "01" Then
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt Assujetti à la contribution supplémentaire d'apprentissage"
-                        Else
-                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt NON Assujetti à la contribution supplémentaire d'apprentissage"
-                        End If
+                        Case NORM_ASSU_CONT_SUP_APPR
+                            If Temp = "01" Then
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt Assujetti à la contribution supplémentaire d'apprentissage"
+                            Else
+                                Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "            Etabt NON Assujetti à la contribution supplémentaire d'apprentissage"
+                            End If
 
-                    Case NORM_BAS_CONT_SUP_APPR
-                        Form1.Text1.Text = Form1.Text1.Text + "   Base : " + Temp
+                        Case NORM_BAS_CONT_SUP_APPR
+                            Form1.Text1.Text = Form1.Text1.Text + "   Base : " + Temp
 
-                    Case NORM_NB_RUB
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Nombre de lignes déclarées : " + Temp
+                        Case NORM_NB_RUB
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Nombre de lignes déclarées : " + Temp
 
-                    Case NORM_NB_S20
-                        Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Nombre d'entreprises déclarées : " + Temp
+                        Case NORM_NB_S20
+                            Form1.Text1.Text = Form1.Text1.Text + vbCrLf + "Nombre d'entreprises déclarées : " + Temp
 
-                    ' A new NIR starts a new individual. The names are reset so that a missing
-                    ' name field does not inherit the previous person's.
-                    Case NORM_NIR
-                        NIR = Temp
-                        nb_ind = nb_ind + 1
-                        Nom_Prenom = ""
-                        Prenom = ""
-                        Nom_Maritale = ""
-                    Case NORM_NOM_FAMILLE
-                        Nom_Prenom = Temp
-                    Case NORM_PRENOM
-                        Prenom = Temp
-                    Case NORM_NOM_MARITAL
-                        Nom_Maritale = Temp
-                    ' Setting the flag makes each following salaried NIC copy this matricule into
-                    ' its period.
-                    Case NORM_MATRICULE_S30
-                        Code_regime_servi = 1
-                        Matricule = Temp
-                    ' A start date opens a new period slot. Every per-period array grows together
-                    ' so that one index addresses the same period in all of them. An array left
-                    ' out here would be too short once the grouping loop reads it with y_i. The
-                    ' first ReDim shrinks the 11-slot declarations to two slots and keeps index 0.
-                    Case NORM_DAT_DEB_PER
-                        Date_Deb_Per = Temp
-                        compt_Nb_Acti_Sal = compt_Nb_Acti_Sal + 1
-                        ReDim Preserve T_Nb_Heures(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Type_Activite(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Pres_Sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Num_Ets_Sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Nb_Est_Ets_Sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Dat_Deb_Sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Type_Montant_Sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Dat_Fin_Sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Nom_Etab(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Temp_act(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Acti(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Entreprise(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Temp_act_sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Acti_sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_RemV1(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_IRCV1(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Nom_Prenom_Sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Nom_prenom_N2(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Bas_Taxe_Appr(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Nom_prenom_N2_sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Etab_NIC(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_NIC_Etab_emet(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Nom_Etab_emet(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_NIR(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Nom_Prenom(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Prenoms(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Nom_Maritale(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Matricule(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_DAT_DEB(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_MOT_DEB(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_DAT_FIN(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_MOT_FIN(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_NIC_Sal(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Indem_Pub(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Sal_Rem(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Sal_Rem_Urssaf(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Sal_Net_Fisc(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Bas_Irc_A(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Bas_Irc_B(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Rap_Irc_A(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Rap_Irc_B(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Ret_Cnracl(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Bas_Ret_Cnracl(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Cont_Cnracl(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Bas_Cont_Cnracl(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Ret_Cnracl_Autre(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Bas_Ret_Cnracl_Autre(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Cont_Cnracl_Autre(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Bas_Cont_Cnracl_Autre(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Bas_Rafp(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Cot_Rafp(compt_Nb_Acti_Sal)
-                        ReDim Preserve T_Mnt_Cont_Rafp(compt_Nb_Acti_Sal)
-                    Case NORM_MOT_DEB_PER
-                        T_MOT_DEB(compt_Nb_Acti_Sal) = Temp
-                    Case NORM_DAT_FIN_PER
-                        Date_Fin_Per = Temp
-                    Case NORM_MOT_FIN_PER
-                        T_MOT_FIN(compt_Nb_Acti_Sal) = Temp
-                    ' The salaried NIC is where the identity, the last company SIREN read and the
-                    ' period dates gathered so far are fixed onto the current period. Values of
-                    ' those fields read after it only reach a later period.
-                    Case NORM_NIC_SALARIE
-                        T_Entreprise(compt_Nb_Acti_Sal) = entreprise
-                        T_NIC_Sal(compt_Nb_Acti_Sal) = Temp
-                        T_NIR(compt_Nb_Acti_Sal) = NIR
-                        T_Nom_Prenom(compt_Nb_Acti_Sal) = Nom_Prenom
-                        T_Prenoms(compt_Nb_Acti_Sal) = Prenom
-                        T_Nom_Maritale(compt_Nb_Acti_Sal) = Nom_Maritale
-                        If Code_regime_servi = 1 Then
-                            T_Matricule(compt_Nb_Acti_Sal) = Matricule
-                        End If
-                        T_DAT_DEB(compt_Nb_Acti_Sal) = Date_Deb_Per
-                        T_DAT_FIN(compt_Nb_Acti_Sal) = Date_Fin_Per
+                        ' A new NIR starts a new individual. The names are reset so that a missing
+                        ' name field does not inherit the previous person's.
+                        Case NORM_NIR
+                            NIR = Temp
+                            nb_ind = nb_ind + 1
+                            Nom_Prenom = ""
+                            Prenom = ""
+                            Nom_Maritale = ""
+                        Case NORM_NOM_FAMILLE
+                            Nom_Prenom = Temp
+                        Case NORM_PRENOM
+                            Prenom = Temp
+                        Case NORM_NOM_MARITAL
+                            Nom_Maritale = Temp
+                        ' Setting the flag makes each following salaried NIC copy this matricule into
+                        ' its period.
+                        Case NORM_MATRICULE_S30
+                            Code_regime_servi = 1
+                            Matricule = Temp
+                        ' A start date opens a new period slot. Every per-period array grows together
+                        ' so that one index addresses the same period in all of them. An array left
+                        ' out here would be too short once the grouping loop reads it with y_i. The
+                        ' first ReDim shrinks the 11-slot declarations to two slots and keeps index 0.
+                        Case NORM_DAT_DEB_PER
+                            Date_Deb_Per = Temp
+                            compt_Nb_Acti_Sal = compt_Nb_Acti_Sal + 1
+                            ReDim Preserve T_Nb_Heures(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Type_Activite(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Pres_Sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Num_Ets_Sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Nb_Est_Ets_Sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Dat_Deb_Sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Type_Montant_Sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Dat_Fin_Sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Nom_Etab(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Temp_act(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Acti(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Entreprise(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Temp_act_sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Acti_sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_RemV1(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_IRCV1(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Nom_Prenom_Sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Nom_prenom_N2(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Bas_Taxe_Appr(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Nom_prenom_N2_sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Etab_NIC(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_NIC_Etab_emet(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Nom_Etab_emet(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_NIR(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Nom_Prenom(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Prenoms(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Nom_Maritale(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Matricule(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_DAT_DEB(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_MOT_DEB(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_DAT_FIN(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_MOT_FIN(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_NIC_Sal(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Indem_Pub(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Sal_Rem(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Sal_Rem_Urssaf(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Sal_Net_Fisc(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Bas_Irc_A(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Bas_Irc_B(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Rap_Irc_A(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Rap_Irc_B(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Ret_Cnracl(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Bas_Ret_Cnracl(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Cont_Cnracl(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Bas_Cont_Cnracl(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Ret_Cnracl_Autre(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Bas_Ret_Cnracl_Autre(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Cont_Cnracl_Autre(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Bas_Cont_Cnracl_Autre(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Bas_Rafp(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Cot_Rafp(compt_Nb_Acti_Sal)
+                            ReDim Preserve T_Mnt_Cont_Rafp(compt_Nb_Acti_Sal)
+                        Case NORM_MOT_DEB_PER
+                            T_MOT_DEB(compt_Nb_Acti_Sal) = Temp
+                        Case NORM_DAT_FIN_PER
+                            Date_Fin_Per = Temp
+                        Case NORM_MOT_FIN_PER
+                            T_MOT_FIN(compt_Nb_Acti_Sal) = Temp
+                        ' The salaried NIC is where the identity, the last company SIREN read and the
+                        ' period dates gathered so far are fixed onto the current period. Values of
+                        ' those fields read after it only reach a later period.
+                        Case NORM_NIC_SALARIE
+                            T_Entreprise(compt_Nb_Acti_Sal) = entreprise
+                            T_NIC_Sal(compt_Nb_Acti_Sal) = Temp
+                            T_NIR(compt_Nb_Acti_Sal) = NIR
+                            T_Nom_Prenom(compt_Nb_Acti_Sal) = Nom_Prenom
+                            T_Prenoms(compt_Nb_Acti_Sal) = Prenom
+                            T_Nom_Maritale(compt_Nb_Acti_Sal) = Nom_Maritale
+                            If Code_regime_servi = 1 Then
+                                T_Matricule(compt_Nb_Acti_Sal) = Matricule
+                            End If
+                            T_DAT_DEB(compt_Nb_Acti_Sal) = Date_Deb_Per
+                            T_DAT_FIN(compt_Nb_Acti_Sal) = Date_Fin_Per
 
-                    ' This writes straight into the current slot and clears the flag. Later
-                    ' salaried NICs then stop copying the S30 matricule, so each slot's matricule
-                    ' comes from its own S40 field until another S30 matricule is read.
-                    Case NORM_MATRICULE_S40
-                        Code_regime_servi = 0
-                        T_Matricule(compt_Nb_Acti_Sal) = Temp
-                    Case NORM_ITERATION_TYPE_PRIME_PUB
-                        S78_Code_TYPE_PRIME_Pub = Temp
-                    Case NORM_MNT_INDEM_PUB
-                        ' The indemnity is kept only when the type code read before it is "102".
-                        ' Any other code is cleared on its first amount, so a later amount without
-                        ' a new code is ignored as well. The amount is assigned, not added, so
-                        ' with several "102" amounts in one period the last one wins.
-                        Dim Temp_Code_TYPE_PRIME_Pub As String = S78_Code_TYPE_PRIME_Pub
-                        If Temp_Code_TYPE_PRIME_Pub = "102" Then
-                            T_Mnt_Indem_Pub(compt_Nb_Acti_Sal) = CDbl(Temp)
-                        Else
-                            S78_Code_TYPE_PRIME_Pub = ""
-                        End If
-                    ' Amounts are assigned, so a field repeated within one period keeps only its
-                    ' last value. Summing happens only across periods during grouping. An amount
-                    ' read before the first start date lands in slot 0, which grouping never
-                    ' totals.
-                    Case NORM_BAS_BRUT_SS
-                        T_Mnt_Sal_Rem(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_BAS_PLAF_SS
-                        T_Mnt_Sal_Rem_Urssaf(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_BAS_IRC_A
-                        T_Bas_Irc_A(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_BAS_IRC_B
-                        T_Bas_Irc_B(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_MNT_RAP_IRC_A
-                        T_Mnt_Rap_Irc_A(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_MNT_RAP_IRC_B
-                        T_Mnt_Rap_Irc_B(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_MNT_RET_CNRACL
-                        T_Mnt_Ret_Cnracl(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_BAS_RET_CNRACL
-                        T_Bas_Ret_Cnracl(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_MNT_CONT_CNRACL
-                        T_Mnt_Cont_Cnracl(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_BAS_CONT_CNRACL
-                        T_Bas_Cont_Cnracl(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_ITERATION_CNRACL_AUTRE
-                        S78_Code_TYPE_Cotisation_Autres = Temp
+                        ' This writes straight into the current slot and clears the flag. Later
+                        ' salaried NICs then stop copying the S30 matricule, so each slot's matricule
+                        ' comes from its own S40 field until another S30 matricule is read.
+                        Case NORM_MATRICULE_S40
+                            Code_regime_servi = 0
+                            T_Matricule(compt_Nb_Acti_Sal) = Temp
+                        Case NORM_ITERATION_TYPE_PRIME_PUB
+                            S78_Code_TYPE_PRIME_Pub = Temp
+                        Case NORM_MNT_INDEM_PUB
+                            ' The indemnity is kept only when the type code read before it is "102".
+                            ' Any other code is cleared on its first amount, so a later amount without
+                            ' a new code is ignored as well. The amount is assigned, not added, so
+                            ' with several "102" amounts in one period the last one wins.
+                            Dim Temp_Code_TYPE_PRIME_Pub As String = S78_Code_TYPE_PRIME_Pub
+                            If Temp_Code_TYPE_PRIME_Pub = "102" Then
+                                T_Mnt_Indem_Pub(compt_Nb_Acti_Sal) = CDbl(Temp)
+                            Else
+                                S78_Code_TYPE_PRIME_Pub = ""
+                            End If
+                        ' Amounts are assigned, so a field repeated within one period keeps only its
+                        ' last value. Summing happens only across periods during grouping. An amount
+                        ' read before the first start date lands in slot 0, which grouping never
+                        ' totals.
+                        Case NORM_BAS_BRUT_SS
+                            T_Mnt_Sal_Rem(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_BAS_PLAF_SS
+                            T_Mnt_Sal_Rem_Urssaf(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_BAS_IRC_A
+                            T_Bas_Irc_A(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_BAS_IRC_B
+                            T_Bas_Irc_B(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_MNT_RAP_IRC_A
+                            T_Mnt_Rap_Irc_A(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_MNT_RAP_IRC_B
+                            T_Mnt_Rap_Irc_B(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_MNT_RET_CNRACL
+                            T_Mnt_Ret_Cnracl(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_BAS_RET_CNRACL
+                            T_Bas_Ret_Cnracl(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_MNT_CONT_CNRACL
+                            T_Mnt_Cont_Cnracl(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_BAS_CONT_CNRACL
+                            T_Bas_Cont_Cnracl(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_ITERATION_CNRACL_AUTRE
+                            S78_Code_TYPE_Cotisation_Autres = Temp
 
-                    ' Only amounts under iteration code "20" are kept, here and in the three cases
-                    ' that follow. The code is not cleared after use, so every such amount read
-                    ' before the next iteration code is taken. Each one replaces the previous
-                    ' value for the period.
-                    Case NORM_MNT_RET_CNRACL_AUTRE
-                        Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
-                        If Temp_Code_TYPE_Cotisation_Autres = "20" Then
-                            T_Mnt_Ret_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
-                        End If
+                        ' Only amounts under iteration code "20" are kept, here and in the three cases
+                        ' that follow. The code is not cleared after use, so every such amount read
+                        ' before the next iteration code is taken. Each one replaces the previous
+                        ' value for the period.
+                        Case NORM_MNT_RET_CNRACL_AUTRE
+                            Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
+                            If Temp_Code_TYPE_Cotisation_Autres = "20" Then
+                                T_Mnt_Ret_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
+                            End If
 
-                    Case NORM_BAS_RET_CNRACL_AUTRE
-                        Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
-                        If Temp_Code_TYPE_Cotisation_Autres = "20" Then
-                            T_Bas_Ret_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
-                        End If
+                        Case NORM_BAS_RET_CNRACL_AUTRE
+                            Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
+                            If Temp_Code_TYPE_Cotisation_Autres = "20" Then
+                                T_Bas_Ret_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
+                            End If
 
-                    Case NORM_MNT_CONT_CNRACL_AUTRE
-                        Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
-                        If Temp_Code_TYPE_Cotisation_Autres = "20" Then
-                            T_Mnt_Cont_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
-                        End If
+                        Case NORM_MNT_CONT_CNRACL_AUTRE
+                            Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
+                            If Temp_Code_TYPE_Cotisation_Autres = "20" Then
+                                T_Mnt_Cont_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
+                            End If
 
-                    Case NORM_BAS_CONT_CNRACL_AUTRE
-                        Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
-                        If Temp_Code_TYPE_Cotisation_Autres = "20" Then
-                            T_Bas_Cont_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
-                        End If
+                        Case NORM_BAS_CONT_CNRACL_AUTRE
+                            Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
+                            If Temp_Code_TYPE_Cotisation_Autres = "20" Then
+                                T_Bas_Cont_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
+                            End If
 
-                    Case NORM_BAS_RAFP
-                        T_Bas_Rafp(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_MNT_COT_RAFP
-                        T_Mnt_Cot_Rafp(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case NORM_MNT_CONT_RAFP
-                        T_Mnt_Cont_Rafp(compt_Nb_Acti_Sal) = CDbl(Temp)
-                    Case Else
-                        ' DoEvents runs only for unmatched lines, which lets the window repaint
-                        ' during long reads.
-                        Application.DoEvents()
-                End Select
-            End While
-            FileClose(1)
+                        Case NORM_BAS_RAFP
+                            T_Bas_Rafp(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_MNT_COT_RAFP
+                            T_Mnt_Cot_Rafp(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case NORM_MNT_CONT_RAFP
+                            T_Mnt_Cont_Rafp(compt_Nb_Acti_Sal) = CDbl(Temp)
+                        Case Else
+                            ' DoEvents runs only for unmatched lines, which lets the window repaint
+                            ' during long reads.
+                            Application.DoEvents()
+                    End Select
+                End While
+            Finally
+                FileClose(1)
+            End Try
         End With
         Form1.Text1.Text = Form1.Text1.Text + vbCrLf + vbCrLf + "Fichier DADS-U Fermé"
 
