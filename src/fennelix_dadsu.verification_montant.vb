@@ -396,8 +396,7 @@ Partial Module fennelix_dadsu
                             ' Any other code is cleared on its first amount, so a later amount without
                             ' a new code is ignored as well. The amount is assigned, not added, so
                             ' with several "102" amounts in one period the last one wins.
-                            Dim Temp_Code_TYPE_PRIME_Pub As String = S78_Code_TYPE_PRIME_Pub
-                            If Temp_Code_TYPE_PRIME_Pub = "102" Then
+                            If S78_Code_TYPE_PRIME_Pub = "102" Then
                                 T_Mnt_Indem_Pub(compt_Nb_Acti_Sal) = CDbl(Temp)
                             Else
                                 S78_Code_TYPE_PRIME_Pub = ""
@@ -434,26 +433,22 @@ Partial Module fennelix_dadsu
                         ' before the next iteration code is taken. Each one replaces the previous
                         ' value for the period.
                         Case NORM_MNT_RET_CNRACL_AUTRE
-                            Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
-                            If Temp_Code_TYPE_Cotisation_Autres = "20" Then
+                            If S78_Code_TYPE_Cotisation_Autres = "20" Then
                                 T_Mnt_Ret_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
                             End If
 
                         Case NORM_BAS_RET_CNRACL_AUTRE
-                            Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
-                            If Temp_Code_TYPE_Cotisation_Autres = "20" Then
+                            If S78_Code_TYPE_Cotisation_Autres = "20" Then
                                 T_Bas_Ret_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
                             End If
 
                         Case NORM_MNT_CONT_CNRACL_AUTRE
-                            Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
-                            If Temp_Code_TYPE_Cotisation_Autres = "20" Then
+                            If S78_Code_TYPE_Cotisation_Autres = "20" Then
                                 T_Mnt_Cont_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
                             End If
 
                         Case NORM_BAS_CONT_CNRACL_AUTRE
-                            Dim Temp_Code_TYPE_Cotisation_Autres As String = S78_Code_TYPE_Cotisation_Autres
-                            If Temp_Code_TYPE_Cotisation_Autres = "20" Then
+                            If S78_Code_TYPE_Cotisation_Autres = "20" Then
                                 T_Bas_Cont_Cnracl_Autre(compt_Nb_Acti_Sal) = CDbl(Temp)
                             End If
 
@@ -660,7 +655,7 @@ Partial Module fennelix_dadsu
         Next
         ' The tolerance is 1 either way. A difference of exactly 1.00 is not reported because the
         ' tests are strict.
-        ecart_max = CInt("1")
+        ecart_max = 1
         ecart_min = ecart_max * -1
         FileOpen(1, fichier_coherence, OpenMode.Output)
         ' This loops up to enreg_eco, the record count, because nb_enr_eco is reused here as the
