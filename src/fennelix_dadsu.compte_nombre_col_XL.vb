@@ -1,9 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports Microsoft.VisualBasic.Compatibility
-
-
 Partial Module fennelix_dadsu
 
     ''' <summary>
